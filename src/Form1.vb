@@ -544,6 +544,10 @@ Public Class Form1
         Getfile()
     End Sub
 
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
