@@ -225,6 +225,9 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Index 1 selects "/", so with the default scale of 10 a value of 5 draws at size 0.5.
         cboOperator.SelectedIndex = 1
+        ' Mono lays the tool strip container out again when its top panel shrinks but not when it
+        ' grows, so the menu and tool strips that the Save button shows again would stay covered.
+        AddHandler ToolStripContainer1.TopToolStripPanel.SizeChanged, Sub() ToolStripContainer1.PerformLayout()
     End Sub
 
     Private Sub ColorMulToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorMulToolStripMenuItem.Click
