@@ -24,7 +24,6 @@ Namespace AxMapWinGIS
 
         Public Sub New()
             BackColor = Color.White
-            DoubleBuffered = True
         End Sub
 
         Public Property OcxState As AxHost.State
