@@ -76,116 +76,119 @@ Public Class Form1
         'Load our file content
 
         Dim content As String
-        Dim strStreamReader As New System.IO.StreamReader(strfileName)
+        ' Nothing is drawn until a file has been opened.
+        If strfileName Is Nothing Then Exit Sub
+        Using strStreamReader As New System.IO.StreamReader(strfileName)
 
-        Dim row_vals As String
-        Dim cols() As String
-        Dim g As Short
-        Dim SplitChar As String = ","
-        ' This counts lines read and drives both the row break and the image number step.
-        Dim intr As Double = 0
-        Dim intImageNum As Double
+            Dim row_vals As String
+            Dim cols() As String
+            Dim g As Short
+            Dim SplitChar As String = ","
+            ' This counts lines read and drives both the row break and the image number step.
+            Dim intr As Double = 0
+            Dim intImageNum As Double
 
-        intImageNum = intRowIncramentStartValue
+            intImageNum = intRowIncramentStartValue
 
-        'setup layer
-        g = AxMap1.NewDrawing(MapWinGIS.tkDrawReferenceList.dlScreenReferencedList)
-        AxMap1.AddLayer(g, True)
+            'setup layer
+            g = AxMap1.NewDrawing(MapWinGIS.tkDrawReferenceList.dlScreenReferencedList)
+            AxMap1.AddLayer(g, True)
 
-        Do
-            ' The body runs once before EndOfStream is tested, so the file must contain at least
-            ' one line.
-            content = strStreamReader.ReadLine()
+            Do
+                ' The body runs once before EndOfStream is tested, so the file must contain at least
+                ' one line.
+                content = strStreamReader.ReadLine()
 
-            'any values?
-            row_vals = content
-            cols = row_vals.Split(",")
-            If intr Mod intRowIncramentRepeat = 0 Then
-                intImageNum -= intRowIncramentValue
-            End If
-
-
-            ' Every intRowBreakRepeat lines the row goes back to 0, so each block of lines is
-            ' drawn over the same rows as the last. intr is a Double, so Mod 0 gives NaN and a
-            ' break value of 0 never resets the row.
-            If intr Mod intRowBreakRepeat = 0 Then
-                row = 0
-            End If
-
-            ' The loop includes intColBreakAt, so with the default 8 every line must have at least
-            ' 9 fields.
-            For col = 0 To intColBreakAt
-                Dim SingleRGB_invert_base10 As Double
-                Dim SingleRGB_base10 As Double 'Holds the intensity of the colour
-
-                'which format? Kodak or HP? (The formats both vary and this allows us to quickly change RY<->GY is we get it wrong
-                If Not cols(col) = "" Then
-                    SingleRGB_base10 = CSng(cols(col))
-                Else
-                    SingleRGB_base10 = 0
+                'any values?
+                row_vals = content
+                cols = row_vals.Split(",")
+                If intr Mod intRowIncramentRepeat = 0 Then
+                    intImageNum -= intRowIncramentValue
                 End If
 
 
-                '17 Setup files - take into account the fact that not found files will be empty strings
-                If Not cols(col).Trim = "" Then
-                    Dim ch As MapWinGIS.Shape
-                Else
+                ' Every intRowBreakRepeat lines the row goes back to 0, so each block of lines is
+                ' drawn over the same rows as the last. intr is a Double, so Mod 0 gives NaN and a
+                ' break value of 0 never resets the row.
+                If intr Mod intRowBreakRepeat = 0 Then
+                    row = 0
                 End If
 
+                ' The loop includes intColBreakAt, so with the default 8 every line must have at least
+                ' 9 fields.
+                For col = 0 To intColBreakAt
+                    Dim SingleRGB_invert_base10 As Double
+                    Dim SingleRGB_base10 As Double 'Holds the intensity of the colour
 
-                '
-                '*************Alter color profile
-                'A) We want to change how strong the color of the cat is. I think 15 is ok.
-                'B) If color strenth is too strong, it takes over into white, so recalc for this.
-                '
-                If Not cols(col).Trim = "" Then
-
-
-                    SingleRGB_base10 *= intColorMultiplier
-
-                    ' Once the scaled value passes 255 the excess goes into red and blue, fading
-                    ' the green towards white. With multiplier 50, a value of 3 gives
-                    ' RGB(0,150,0), and 6 gives 300, so RGB(45,300,45). RGB treats anything over
-                    ' 255 as 255, so that becomes (45,255,45).
-                    If SingleRGB_base10 > 255 Then
-                        SingleRGB_invert_base10 = SingleRGB_base10 - 255
+                    'which format? Kodak or HP? (The formats both vary and this allows us to quickly change RY<->GY is we get it wrong
+                    If Not cols(col) = "" Then
+                        SingleRGB_base10 = CSng(cols(col))
                     Else
-                        SingleRGB_invert_base10 = 0
+                        SingleRGB_base10 = 0
                     End If
 
 
-                    'Draw point on screen.
-                    Select Case cboOperator.SelectedIndex
-                        Case 0
-                            ' Each cell is drawn at x = col * X-Scale + translateX and y = row *
-                            ' Y-Scale + translateY in control pixels, e.g. col 2, X-Scale 25,
-                            ' translateX 50 gives x = 100. The point size is the cell value
-                            ' combined with txtScale by the chosen operator, and the case numbers
-                            ' follow the combo items "*", "/", "+", "-".
-                            AxMap1.DrawPoint((col * txtXScale.Text) + translateX, (row * txtYScale.Text) + translateY, (cols(col) * txtScale.Text), Convert.ToUInt32(RGB(SingleRGB_invert_base10, SingleRGB_base10, SingleRGB_invert_base10)))
-                        Case 1
-                            AxMap1.DrawPoint((col * txtXScale.Text) + translateX, (row * txtYScale.Text) + translateY, (cols(col) / txtScale.Text), Convert.ToUInt32(RGB(SingleRGB_invert_base10, SingleRGB_base10, SingleRGB_invert_base10)))
-                        Case 2
-                            AxMap1.DrawPoint((col * txtXScale.Text) + translateX, (row * txtYScale.Text) + translateY, (CDbl(cols(col)) + CDbl(txtScale.Text)), Convert.ToUInt32(RGB(SingleRGB_invert_base10, SingleRGB_base10, SingleRGB_invert_base10)))
-                        Case 3
-                            AxMap1.DrawPoint((col * txtXScale.Text) + translateX, (row * txtYScale.Text) + translateY, (CDbl(cols(col)) - CDbl(txtScale.Text)), Convert.ToUInt32(RGB(SingleRGB_invert_base10, SingleRGB_base10, SingleRGB_invert_base10)))
-                    End Select
-
-                    If chunkWrite Then
-                        ' This runs after every drawn point, not once per row. The name stays the
-                        ' same across a block, so each capture overwrites the last and the final
-                        ' file holds the whole block.
-                        writeImageChunk("jpg", intImageNum)
+                    '17 Setup files - take into account the fact that not found files will be empty strings
+                    If Not cols(col).Trim = "" Then
+                        Dim ch As MapWinGIS.Shape
+                    Else
                     End If
 
-                End If
+
+                    '
+                    '*************Alter color profile
+                    'A) We want to change how strong the color of the cat is. I think 15 is ok.
+                    'B) If color strenth is too strong, it takes over into white, so recalc for this.
+                    '
+                    If Not cols(col).Trim = "" Then
 
 
-            Next
-            row = row + 1
-            intr += 1
+                        SingleRGB_base10 *= intColorMultiplier
 
-        Loop Until strStreamReader.EndOfStream = True
+                        ' Once the scaled value passes 255 the excess goes into red and blue, fading
+                        ' the green towards white. With multiplier 50, a value of 3 gives
+                        ' RGB(0,150,0), and 6 gives 300, so RGB(45,300,45). RGB treats anything over
+                        ' 255 as 255, so that becomes (45,255,45).
+                        If SingleRGB_base10 > 255 Then
+                            SingleRGB_invert_base10 = SingleRGB_base10 - 255
+                        Else
+                            SingleRGB_invert_base10 = 0
+                        End If
+
+
+                        'Draw point on screen.
+                        Select Case cboOperator.SelectedIndex
+                            Case 0
+                                ' Each cell is drawn at x = col * X-Scale + translateX and y = row *
+                                ' Y-Scale + translateY in control pixels, e.g. col 2, X-Scale 25,
+                                ' translateX 50 gives x = 100. The point size is the cell value
+                                ' combined with txtScale by the chosen operator, and the case numbers
+                                ' follow the combo items "*", "/", "+", "-".
+                                AxMap1.DrawPoint((col * txtXScale.Text) + translateX, (row * txtYScale.Text) + translateY, (cols(col) * txtScale.Text), Convert.ToUInt32(RGB(SingleRGB_invert_base10, SingleRGB_base10, SingleRGB_invert_base10)))
+                            Case 1
+                                AxMap1.DrawPoint((col * txtXScale.Text) + translateX, (row * txtYScale.Text) + translateY, (cols(col) / txtScale.Text), Convert.ToUInt32(RGB(SingleRGB_invert_base10, SingleRGB_base10, SingleRGB_invert_base10)))
+                            Case 2
+                                AxMap1.DrawPoint((col * txtXScale.Text) + translateX, (row * txtYScale.Text) + translateY, (CDbl(cols(col)) + CDbl(txtScale.Text)), Convert.ToUInt32(RGB(SingleRGB_invert_base10, SingleRGB_base10, SingleRGB_invert_base10)))
+                            Case 3
+                                AxMap1.DrawPoint((col * txtXScale.Text) + translateX, (row * txtYScale.Text) + translateY, (CDbl(cols(col)) - CDbl(txtScale.Text)), Convert.ToUInt32(RGB(SingleRGB_invert_base10, SingleRGB_base10, SingleRGB_invert_base10)))
+                        End Select
+
+                        If chunkWrite Then
+                            ' This runs after every drawn point, not once per row. The name stays the
+                            ' same across a block, so each capture overwrites the last and the final
+                            ' file holds the whole block.
+                            writeImageChunk("jpg", intImageNum)
+                        End If
+
+                    End If
+
+
+                Next
+                row = row + 1
+                intr += 1
+
+            Loop Until strStreamReader.EndOfStream = True
+        End Using
         bDrawn = True
 
     End Sub

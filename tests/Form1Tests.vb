@@ -81,14 +81,17 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Redraw_DrawsWithTheNewScaleOverWhatIsShown()
+    Public Sub Redraw_DrawsTheFileAsItIsNowWithTheNewScaleOverWhatIsShown_AndNothingBeforeAFileIsOpen()
         Driver.Run(Sub(d)
+            d.Click("ToolStripButton4")
             OpenCsv(d)
+            File.WriteAllText("a.csv", "3,6,3,3,3,3,3,3,3" & vbLf & "4,4,4,4,4,4,4,4,6" & vbLf)
             CType(d.Member("txtXScale"), ToolStripTextBox).Text = "40"
             d.Click("ToolStripButton4")
             Dim map As Bitmap = d.Map()
             AssertColour(Color.FromArgb(45, 255, 45), map.GetPixel(90, 50))
             AssertColour(Color.FromArgb(45, 255, 45), map.GetPixel(75, 50))
+            AssertColour(Color.FromArgb(45, 255, 45), map.GetPixel(370, 75))   ' the new last cell
         End Sub)
     End Sub
 
