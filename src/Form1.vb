@@ -114,9 +114,9 @@ Public Class Form1
                     row = 0
                 End If
 
-                ' The loop includes intColBreakAt, so with the default 8 every line must have at least
-                ' 9 fields.
-                For col = 0 To intColBreakAt
+                ' The loop includes intColBreakAt, so with the default 8 it draws up to 9 fields; a
+                ' shorter line draws the fields it has.
+                For col = 0 To Math.Min(intColBreakAt, cols.Length - 1)
                     Dim SingleRGB_invert_base10 As Double
                     Dim SingleRGB_base10 As Double 'Holds the intensity of the colour
 

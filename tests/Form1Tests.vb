@@ -35,7 +35,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Open_DrawsEachCellAsAGreenPoint_FadingToWhitePast255()
+    Public Sub Open_DrawsEachCellAsAGreenPoint_FadingToWhitePast255_AndAShortLineAsFarAsItGoes()
         Driver.Run(Sub(d)
             OpenCsv(d)
             Dim map As Bitmap = d.Map()
@@ -44,6 +44,11 @@ Public Class Form1Tests
             AssertColour(Color.FromArgb(0, 200, 0), map.GetPixel(50, 75))
             AssertColour(Green3, map.GetPixel(250, 50))   ' column 8, the break column
             AssertColour(White, map.GetPixel(275, 50))
+            File.WriteAllText("short.csv", "3" & vbLf & "4,4" & vbLf)
+            d.Answer(Path.GetFullPath("short.csv"))
+            d.Click("OpenToolStripMenuItem")
+            Assert.Empty(d.Messages)
+            AssertColour(Color.FromArgb(0, 200, 0), d.Map().GetPixel(75, 75))
         End Sub)
     End Sub
 
