@@ -108,10 +108,15 @@ Public Class Form1
 
 
                 ' Every intRowBreakRepeat lines the row goes back to 0, so each block of lines is
-                ' drawn over the same rows as the last. intr is a Double, so Mod 0 gives NaN and a
-                ' break value of 0 never resets the row.
+                ' drawn over the same rows as the last; when writing images, the map is cleared first
+                ' so that each block's images hold that block alone. intr is a Double, so Mod 0 gives
+                ' NaN and a break value of 0 never resets the row.
                 If intr Mod intRowBreakRepeat = 0 Then
                     row = 0
+                    If chunkWrite Then
+                        AxMap1.ClearDrawings()
+                        g = AxMap1.NewDrawing(MapWinGIS.tkDrawReferenceList.dlScreenReferencedList)
+                    End If
                 End If
 
                 ' The loop includes intColBreakAt, so with the default 8 it draws up to 9 fields; a

@@ -219,7 +219,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ImageNumbering_NamesTheImagesOfEachBlockOfRows()
+    Public Sub ImageNumbering_NamesTheImagesOfEachBlockOfRows_WhichHoldThatBlockAlone()
         Driver.Run(Sub(d)
             d.Answer("1", "3", "20")
             d.Click("IncramentNewRowsByToolStripMenuItem")
@@ -229,6 +229,9 @@ Public Class Form1Tests
             d.Answer("12")
             d.Click("WriteMultipleImagesToolStripMenuItem")
             Assert.Equal({"c:\image14.jpg", "c:\image17.jpg"}, Directory.GetFiles(".", "*.jpg").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+            Using first As New Bitmap("c:\image17.jpg")
+                Assert.InRange(first.GetPixel(50, 75).R, 200, 255)   ' line 2, drawn by Open, is cleared away
+            End Using
         End Sub)
     End Sub
 
