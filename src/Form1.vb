@@ -383,8 +383,8 @@ Public Class Form1
         'Get input from user as to where it wants a break at
         Dim intImage As Integer
         ' The entry is reduced by one and kept as the row break for every later draw, e.g.
-        ' entering 12 breaks every 11 lines. Any entry of 1 or less is refused.
-        intImage = InputBox("At which row would you like to create a new image ", "chunk", intRowBreakRepeat)
+        ' entering 12 breaks every 11 lines. Any entry of 1 or less, a non-number or Cancel is refused.
+        intImage = Val(InputBox("At which row would you like to create a new image ", "chunk", intRowBreakRepeat))
         intImage -= 1
         If intImage > 0 Then
 
