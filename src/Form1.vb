@@ -272,6 +272,8 @@ Public Class Form1
         ccgView.ReleaseHdc(ccHdcView)
         ' Both device contexts are handed back before the bitmap is used any further.
         ccgSave.ReleaseHdc(ccHdcSave)
+        ccgView.Dispose()
+        ccgSave.Dispose()
 
         iSaveFile.Filter = "Bitmap Format (*.bmp)|*.bmp|Emf Format (*.emf)|*.emf|Exif Format (*.exf)|" _
                             & "*.exf|Gif Format (*.gif)|*.gif|Icon Format (*.Ico)|*.Ico|JPeg Format " _
@@ -312,6 +314,7 @@ Public Class Form1
 
 
         End If
+        ccBmp.Dispose()
 
     End Sub
 
@@ -336,6 +339,8 @@ Public Class Form1
         'Release handles
         ccgView.ReleaseHdc(ccHdcView)
         ccgSave.ReleaseHdc(ccHdcSave)
+        ccgView.Dispose()
+        ccgSave.Dispose()
 
         Dim ccImageFormat As System.Drawing.Imaging.ImageFormat
         ' The caller passes the extension without its dot, and it is mapped the same way as in the
@@ -369,6 +374,8 @@ Public Class Form1
 
         ' This builds names such as c:\image12.5.jpg from the Double passed in as text.
         ccBmp.Save(strImageBaseName & imgNum & "." & ext, ccImageFormat)
+        ccBmp.Dispose()
+        iSaveFile.Dispose()
 
 
     End Sub
@@ -494,6 +501,8 @@ Public Class Form1
         'Release handles
         ccgView.ReleaseHdc(ccHdcView)
         ccgSave.ReleaseHdc(ccHdcSave)
+        ccgView.Dispose()
+        ccgSave.Dispose()
 
         iSaveFile.Filter = "Bitmap Format (*.bmp)|*.bmp|Emf Format (*.emf)|*.emf|Exif Format (*.exf)|" _
                             & "*.exf|Gif Format (*.gif)|*.gif|Icon Format (*.Ico)|*.Ico|JPeg Format " _
@@ -505,6 +514,7 @@ Public Class Form1
             ToolStrip1.Visible = True
             ToolStrip2.Visible = True
             MainMenuStrip.Visible = True
+            ccBmp.Dispose()
             Exit Sub
         End If
 
@@ -538,6 +548,7 @@ Public Class Form1
 
 
         ccBmp.Save(iSaveFile.FileName, ccImageFormat)
+        ccBmp.Dispose()
 
         'Put the menu items back again
         ToolsToolStripMenuItem.Visible = True
