@@ -266,7 +266,7 @@ Public Class Form1
 
         'API call to the GDI32.DLl's BitBlt function (Screenshot)
         BitBlt(ccHdcSave, 0, 0, AxMap1.ClientRectangle.Width, AxMap1.ClientRectangle.Height, _
-               ccHdcView, 0, 0, &HCC0020)
+               ccHdcView, 0, 0, CopyPixelOperation.SourceCopy)
 
         'Release handles
         ccgView.ReleaseHdc(ccHdcView)
@@ -334,7 +334,7 @@ Public Class Form1
 
         'API call to the GDI32.DLl's BitBlt function (Screenshot)
         BitBlt(ccHdcSave, 0, 0, AxMap1.ClientRectangle.Width, AxMap1.ClientRectangle.Height, _
-               ccHdcView, 0, 0, &HCC0020)
+               ccHdcView, 0, 0, CopyPixelOperation.SourceCopy)
 
         'Release handles
         ccgView.ReleaseHdc(ccHdcView)
@@ -496,7 +496,7 @@ Public Class Form1
 
         'API call to the GDI32.DLl's BitBlt function (Screenshot)
         BitBlt(ccHdcSave, 0, 0, AxMap1.ClientRectangle.Width, AxMap1.ClientRectangle.Height, _
-               ccHdcView, 50, 50, &HCC0020)
+               ccHdcView, 50, 50, CopyPixelOperation.SourceCopy)
 
         'Release handles
         ccgView.ReleaseHdc(ccHdcView)
