@@ -80,7 +80,6 @@ Public Class Form1
         If strfileName Is Nothing Then Exit Sub
         Using strStreamReader As New System.IO.StreamReader(strfileName)
 
-            Dim row_vals As String
             Dim cols() As String
             Dim g As Short
             Dim SplitChar As String = ","
@@ -100,8 +99,7 @@ Public Class Form1
                 content = strStreamReader.ReadLine()
 
                 'any values?
-                row_vals = content
-                cols = row_vals.Split(",")
+                cols = content.Split(SplitChar)
                 If intr Mod intRowIncramentRepeat = 0 Then
                     intImageNum -= intRowIncramentValue
                 End If
