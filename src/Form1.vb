@@ -46,17 +46,8 @@ Public Class Form1
                 ' Clearing first stops the new file's points from landing on top of the old ones.
                 AxMap1.ClearDrawings() 'remove existing image
 
-                Dim boolMer As Boolean = False
-
                 strfileName = OpenFileDialog1.FileName
                 ParseFile()
-
-                If boolMer Then
-                    Dim LoSplit() As String = strfileName.Split(".")
-
-                Else
-
-                End If
 
             End If
         Catch
@@ -128,13 +119,6 @@ Public Class Form1
                         SingleRGB_base10 = CSng(cols(col))
                     Else
                         SingleRGB_base10 = 0
-                    End If
-
-
-                    '17 Setup files - take into account the fact that not found files will be empty strings
-                    If Not cols(col).Trim = "" Then
-                        Dim ch As MapWinGIS.Shape
-                    Else
                     End If
 
 

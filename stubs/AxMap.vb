@@ -4,9 +4,6 @@ Namespace MapWinGIS
     Public Enum tkDrawReferenceList
         dlScreenReferencedList
     End Enum
-
-    Public Class Shape
-    End Class
 End Namespace
 
 Namespace AxMapWinGIS
