@@ -234,7 +234,7 @@ Public Class Form1
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
 
         Dim ccgView, ccgSave As Graphics 'View and save graphics objects
-        Dim ccBmp, ccbmpSave As Bitmap 'View and save bitmap objects
+        Dim ccBmp As Bitmap 'Screenshot bitmap
         Dim ccHdcView, ccHdcSave As IntPtr 'View and save device handles to the GDI drawing surface.
 
         ccgView = AxMap1.CreateGraphics() 'Get graphcs object of visible Map screen
@@ -304,7 +304,7 @@ Public Class Form1
 
 
         Dim ccgView, ccgSave As Graphics 'View and save graphics objects
-        Dim ccBmp, ccbmpSave As Bitmap 'View and save bitmap objects
+        Dim ccBmp As Bitmap 'Screenshot bitmap
         Dim ccHdcView, ccHdcSave As IntPtr 'View and save device handles to the GDI drawing surface.
 
         ccgView = AxMap1.CreateGraphics() 'Get graphcs object of visible Map screen
@@ -312,7 +312,6 @@ Public Class Form1
         ccgSave = Graphics.FromImage(ccBmp) 'Get graphics from screenshot
         ccHdcView = ccgView.GetHdc()
         ccHdcSave = ccgSave.GetHdc()
-        Dim iSaveFile As New SaveFileDialog
 
         'API call to the GDI32.DLl's BitBlt function (Screenshot)
         BitBlt(ccHdcSave, 0, 0, AxMap1.ClientRectangle.Width, AxMap1.ClientRectangle.Height, _
@@ -357,7 +356,6 @@ Public Class Form1
         ' This builds names such as c:\image12.5.jpg from the Double passed in as text.
         ccBmp.Save(strImageBaseName & imgNum & "." & ext, ccImageFormat)
         ccBmp.Dispose()
-        iSaveFile.Dispose()
 
 
     End Sub
@@ -459,7 +457,7 @@ Public Class Form1
         'save the image
 
         Dim ccgView, ccgSave As Graphics 'View and save graphics objects
-        Dim ccBmp, ccbmpSave As Bitmap 'View and save bitmap objects
+        Dim ccBmp As Bitmap 'Screenshot bitmap
         Dim ccHdcView, ccHdcSave As IntPtr 'View and save device handles to the GDI drawing surface.
 
         ccgView = AxMap1.CreateGraphics() 'Get graphcs object of visible Map screen
